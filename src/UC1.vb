@@ -52,6 +52,14 @@ Imports ElnetoShared
     ''' </summary>
     Private m_changingZoom As Boolean
 
+    Public Sub New()
+        ' The paired handlers stay off while InitializeComponent sets the zoom values: a
+        ' NumericUpDown's value would reach its TrackBar before the TrackBar's Maximum is set.
+        m_changingZoom = True
+        Call InitializeComponent()
+        m_changingZoom = False
+    End Sub
+
     ''' <summary>
     ''' Marks the page changed and notifies the host, but not while values are being loaded.
     ''' RefreshErrorState runs in both cases, which clears the error text and the hover help shown
@@ -262,6 +270,10 @@ NoChangeMade:
 
     Private Sub lblInspectorZoomPercentage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblInspectorZoomPercentage.MouseMove
         Call HandleMouseMove(lblInspectorZoomPercentage.Name)
+    End Sub
+
+    Private Sub nudInspectorZoomPercentage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles nudInspectorZoomPercentage.MouseMove
+        Call HandleMouseMove(nudInspectorZoomPercentage.Name)
     End Sub
 
     Private Sub lblInspectorZoomPercentage_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblInspectorZoomPercentage.MouseClick
