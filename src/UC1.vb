@@ -414,6 +414,8 @@ NoChangeMade:
 
         Exit Sub
 ErrorHandler:
+        m_changingZoom = False
+        m_initializing = False
         Call CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, CType(0, MsgBoxResult), "ZoomEmailWindows.LoadValues")
     End Sub
 
