@@ -80,7 +80,7 @@ NoChangeMade:
         Call CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxResult.Ok, "ZoomEmailWindows.SetDirty")
     End Sub
 
-    Private Sub optFilter_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optAlwaysZoom.CheckedChanged, optNeverZoom.CheckedChanged
+    Private Sub optDefaultButtonBehavior_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optAlwaysZoom.CheckedChanged, optNeverZoom.CheckedChanged
         Call SetDirty()
     End Sub
 
