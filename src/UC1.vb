@@ -416,7 +416,7 @@ NoChangeMade:
 ErrorHandler:
         m_changingZoom = False
         m_initializing = False
-        Call CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, CType(0, MsgBoxResult), "ZoomEmailWindows.LoadValues")
+        Call CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, MsgBoxStyle.OkOnly, "ZoomEmailWindows.LoadValues")
     End Sub
 
     ''' <summary>
